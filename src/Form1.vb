@@ -79,11 +79,15 @@ Public Class Form1
 
         Dim vpnProcess As New Process()
         vpnProcess.StartInfo.FileName = "rasdial"
-        vpnProcess.StartInfo.Arguments = QuoteArgument("VPN") & " " & QuoteArgument(tb_user.Text) & " " & QuoteArgument(tb_pass.Text) & " /phonebook:" & QuoteArgument(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\vpnconnector\connection.pbk")
+        vpnProcess.StartInfo.Arguments = QuoteArgument("VPN") & " " & If(tb_user.Text = "" And tb_pass.Text <> "", """""", QuoteArgument(tb_user.Text)) & " " & QuoteArgument(tb_pass.Text) & " /phonebook:" & QuoteArgument(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\vpnconnector\connection.pbk")
         vpnProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
         vpnProcess.Start()
-        ' This blocks until rasdial exits. The controls below change whatever the exit code was.
+        ' This blocks until rasdial exits. A failed dial says so and leaves the fields open.
         vpnProcess.WaitForExit()
+        If vpnProcess.ExitCode <> 0 Then
+            MsgBox("rasdial could not connect (error " & vpnProcess.ExitCode & ").")
+            Exit Sub
+        End If
         Me.btn_connect.Enabled = False
         Me.Btn_desconnect.Enabled = True
         Me.tb_vpn.ReadOnly = True

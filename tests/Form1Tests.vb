@@ -18,6 +18,18 @@ Public Class Form1Tests
         Return CType(app.GetType().GetProperty("MainForm", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(app), Form1)
     End Function
 
+    ' Closes every other open form, the message box that Connect shows, while Connect waits on it.
+    Private Shared Function MessageBoxCloser(form As Form1) As Timer
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                        box.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Return closer
+    End Function
+
     <Fact>
     Public Sub StartShowsForm1WithItsBackgroundPicturesAndIcon()
         Using form As Form1 = StartForm()
@@ -80,19 +92,25 @@ Public Class Form1Tests
         End Using
     End Sub
 
+    ' With no host the dial fails, and the fields stay open for another try.
+    <Fact>
+    Public Sub ConnectThatFailsToDialLeavesTheFieldsOpen()
+        Using form As Form1 = StartForm(), closer As Timer = MessageBoxCloser(form)
+            form.Show()
+            form.tb_user.Text = "bob"
+            form.btn_connect.PerformClick()
+            Assert.True(form.btn_connect.Enabled)
+            Assert.False(form.Btn_desconnect.Enabled)
+            Assert.False(form.tb_vpn.ReadOnly Or form.tb_user.ReadOnly Or form.tb_pass.ReadOnly)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub ConnectWithEmptyFieldsWritesNothing()
         Dim folder As String = Path.GetDirectoryName(Phonebook)
         If Directory.Exists(folder) Then Directory.Delete(folder, True)
-        Using form As Form1 = StartForm(), closer As New Timer With {.Interval = 200}
-            ' The empty message box is the only other open form while it shows.
-            AddHandler closer.Tick, Sub()
-                                        For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
-                                            box.Close()
-                                        Next
-                                    End Sub
+        Using form As Form1 = StartForm(), closer As Timer = MessageBoxCloser(form)
             form.Show()
-            closer.Start()
             form.btn_connect.PerformClick()
             Assert.False(Directory.Exists(folder))
             Assert.True(form.btn_connect.Enabled)
