@@ -126,39 +126,27 @@ Public Class Form1
     End Sub
 
     Private Sub Link_facebook_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Link_facebook.LinkClicked
-        Dim File As String
-        File = "https://www.facebook.com/example.author"
-        Process.Start(File)
+        Process.Start("https://www.facebook.com/example.author")
     End Sub
 
     Private Sub Link_twitter_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Link_twitter.LinkClicked
-        Dim File As String
-        File = "https://twitter.com/ExampleAuthor"
-        Process.Start(File)
+        Process.Start("https://twitter.com/ExampleAuthor")
     End Sub
 
     Private Sub Link_youtube_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Link_youtube.LinkClicked
-        Dim File As String
-        File = "https://www.youtube.com/c/exampleauthor"
-        Process.Start(File)
+        Process.Start("https://www.youtube.com/c/exampleauthor")
     End Sub
 
     Private Sub Link_plus_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Link_plus.LinkClicked
-        Dim File As String
-        File = "https://plus.google.com/u/0/000000000000000000000"
-        Process.Start(File)
+        Process.Start("https://plus.google.com/u/0/000000000000000000000")
     End Sub
 
     Private Sub Link_github_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Link_github.LinkClicked
-        Dim File As String
-        File = "https://github.com/example-author"
-        Process.Start(File)
+        Process.Start("https://github.com/example-author")
     End Sub
 
     Private Sub Link_web_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles Link_web.LinkClicked
-        Dim File As String
-        File = "http://www.author-blog.example"
-        Process.Start(File)
+        Process.Start("http://www.author-blog.example")
 
 
     End Sub
